@@ -1,0 +1,25 @@
+using Microsoft.DirectX.AudioVideoPlayback;
+
+namespace ZendeRel
+{
+    /// <summary>
+    /// Wraps one Managed DirectX Audio object; the file is opened once, at construction.
+    /// </summary>
+    public class SoundPlayer
+    {
+        private Microsoft.DirectX.AudioVideoPlayback.Audio monAudio;
+
+        /// <summary>
+        /// The file is loaded here, so a bad path fails at construction, not at play.
+        /// </summary>
+        public SoundPlayer(string file) => monAudio = new Microsoft.DirectX.AudioVideoPlayback.Audio(file);
+
+        public void PlaySound() { 
+            monAudio.Play(); 
+        }
+
+        public void StopPlaying() { 
+            monAudio.Stop(); 
+        }
+    }
+}
