@@ -206,7 +206,7 @@ Public Class frmMain
         RestoreWindow()
     End Sub
 
-    Private Sub nud_interval_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub nud_interval_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_interval.ValueChanged
 
         pingTimer.Interval = nud_interval.Value * 60000
 
@@ -320,7 +320,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub nud_interval_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub nud_interval_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles nud_interval.Validating
         If nud_interval.Value <= 0 Then
             ep_interval.SetError(nud_interval, "Une minute minimum.")
             Valid = False
@@ -498,7 +498,7 @@ Public Class frmMain
     Private Sub DisplayNotificationWindow(ByVal strMessage As String)
         Dim fromImage As Image
         ' The image is reloaded from disk on every popup.
-        fromImage = Bitmap.FromFile(".\Images\icon.gif")
+        fromImage = Bitmap.FromFile("./Images/icon.gif")
         With NotificationWindow
             .CloseButton = True
             .CornerImage = fromImage.GetThumbnailImage(32, 32, Nothing, Nothing)
