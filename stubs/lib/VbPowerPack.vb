@@ -105,10 +105,11 @@ Namespace VbPowerPack
             AddHandler back.Click, AddressOf OnPopupClick
 
             If CloseButton Then
-                Dim closer As New Button
+                Dim closer As New Label
                 closer.Text = "X"
-                closer.FlatStyle = FlatStyle.Flat
-                closer.SetBounds(popup.Width - 22, 4, 18, 18)
+                closer.BorderStyle = BorderStyle.FixedSingle
+                closer.TextAlign = ContentAlignment.MiddleCenter
+                closer.SetBounds(popup.Width - 24, 4, 20, 20)
                 back.Controls.Add(closer)
                 AddHandler closer.Click, Sub() popup.Close()
             End If
