@@ -25,6 +25,10 @@ Public Class FrmMainTests
             Assert.False(form.chk_sound_connexion_internet.Checked)
             Assert.True(form.chk_popup_connexion_internet.Checked)
             Assert.False(form.btn_appliquer.Enabled)
+            ' An edit then Annuler brings the saved values back.
+            form.txt_ip.Text = "edited"
+            CallPrivate(form, "btn_annuler_Click", form.btn_annuler, EventArgs.Empty)
+            Assert.Equal("127.0.0.2", form.txt_ip.Text)
         End Using
     End Sub
 
@@ -75,6 +79,14 @@ Public Class FrmMainTests
         Using form As New frmMain
             form.txt_ip.Text = "127.0.0.1"
             Assert.True(CallPrivate(form, "checkLibeBoxConnexion"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheAboutBoxShowsTheVersion()
+        Using about As New frmApropos
+            about.Show()
+            Assert.Equal("Version : " & Application.ProductVersion, about.lbl_version.Text)
         End Using
     End Sub
 
