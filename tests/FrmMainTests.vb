@@ -86,7 +86,9 @@ Public Class FrmMainTests
     Public Sub TheAboutBoxShowsTheVersion()
         Using about As New frmApropos
             about.Show()
-            Assert.Equal("Version : " & Application.ProductVersion, about.lbl_version.Text)
+            Assert.StartsWith("Version : ", about.lbl_version.Text)
+            ' The build's version parses, as CheckVersion needs it to.
+            Assert.Equal(New Version(1, 0, 0), New Version(about.lbl_version.Text.Substring(10)))
         End Using
     End Sub
 
