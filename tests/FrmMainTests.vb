@@ -30,6 +30,19 @@ Public Class FrmMainTests
             CallPrivate(form, "btn_annuler_Click", form.btn_annuler, EventArgs.Empty)
             Assert.Equal("127.0.0.2", form.txt_ip.Text)
         End Using
+        ' An emptied field keeps Appliquer from saving, though a filled field was validated after
+        ' it; the timer closes the error message.
+        Using form As New frmMain, closer As New Timer
+            CallPrivate(form, "getSettings")
+            form.txt_ip.Text = ""
+            CallPrivate(form, "txt_ip_Validating", form.txt_ip, New ComponentModel.CancelEventArgs)
+            CallPrivate(form, "txt_user_root_Validating", form.txt_user_root, New ComponentModel.CancelEventArgs)
+            AddHandler closer.Tick, Sub() Application.OpenForms(Application.OpenForms.Count - 1).Close()
+            closer.Interval = 500
+            closer.Start()
+            CallPrivate(form, "btn_appliquer_Click", form.btn_appliquer, EventArgs.Empty)
+            Assert.True(form.btn_appliquer.Enabled)
+        End Using
     End Sub
 
     <Fact>

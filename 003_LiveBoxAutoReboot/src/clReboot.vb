@@ -39,14 +39,14 @@ Public Class clReboot
 
                 telnet.RemoteHost = remoteHost
                 telnet.Connected = True
-                ' User, password and reboot go out one second apart, so a session holds its worker
-                ' thread about four seconds.
+                ' User, password and reboot go out one second apart, each as a line ended by CR LF,
+                ' so a session holds its worker thread about four seconds.
                 Threading.Thread.Sleep(1000)
-                telnet.DataToSend = New String(CType(user, Char()), 0, Len(user))
+                telnet.DataToSend = New String(CType(user, Char()), 0, Len(user)) & vbCrLf
                 Threading.Thread.Sleep(1000)
-                telnet.DataToSend = New String(CType(password, Char()), 0, Len(password))
+                telnet.DataToSend = New String(CType(password, Char()), 0, Len(password)) & vbCrLf
                 Threading.Thread.Sleep(1000)
-                telnet.DataToSend = New String(CType("reboot", Char()), 0, 6)
+                telnet.DataToSend = New String(CType("reboot", Char()), 0, 6) & vbCrLf
                 Threading.Thread.Sleep(1000)
                 telnet.Connected = False
                 TelnetSuccess = True
@@ -57,8 +57,10 @@ Public Class clReboot
                 telnet.Connected = False
             End If
         Catch
-            ' Any exception while connecting or sending reports failure.
+            ' Any exception while connecting or sending reports failure, and closes the session so
+            ' that the next reboot connects again.
             TelnetSuccess = False
+            telnet.Connected = False
         End Try
     End Sub
 

@@ -29,8 +29,8 @@ Public Class frmMain
     Dim pingTimer As New System.Windows.Forms.Timer
     ''' <summary>
     ''' Every Validating handler overwrites this one flag, so it holds the result of whichever field
-    ''' was validated last. It starts False, so OK and Appliquer refuse to save until at least one
-    ''' field has been validated.
+    ''' was validated last. OK and Appliquer validate every field again and save only when no field
+    ''' shows its error.
     ''' </summary>
     Dim Valid As Boolean
     Dim mySettings As New HCAppConfig.AppConfig
@@ -91,7 +91,8 @@ Public Class frmMain
         ' Appliquer being enabled is the only record of unsaved edits. When it is disabled, OK
         ' just hides the window.
         If btn_appliquer.Enabled Then
-            If Valid Then
+            Me.ValidateChildren()
+            If Valid And Not ErrorShown() Then
                 saveSettings()
                 Me.Hide()
             Else
@@ -111,7 +112,7 @@ Public Class frmMain
         TrayIcon.Visible = True
         getSettings()
         ' This must follow getSettings, because the timeouts are read there and are still zero
-        ' before it. They are passed only at construction, and saveSettings never rebuilds Reboot.
+        ' before it. They are passed only at construction, so saveSettings builds Reboot again.
         Reboot = New clReboot(pingTimeOut, telnetTimeOut)
         ' The first check runs at load rather than waiting a full interval.
         checkConnection()
@@ -228,6 +229,7 @@ Public Class frmMain
         mySettings.SetValue("telnetEchecs", Me.nud_telnetechecs.Value.ToString, True)
         mySettings.SetValue("popupNoConnexion", Me.chk_popup_connexion_internet.Checked.ToString, True)
         mySettings.SetValue("soundNoConnexion", Me.chk_sound_connexion_internet.Checked.ToString, True)
+        Reboot = New clReboot(Me.nud_toping.Value, Me.nud_totelnet.Value)
 
         Me.btn_appliquer.Enabled = False
     End Sub
@@ -263,6 +265,14 @@ Public Class frmMain
         Me.btn_appliquer.Enabled = False
 
     End Sub
+
+    Private Function ErrorShown() As Boolean
+        Return ep_iplivebox.GetError(txt_ip) <> "" Or ep_rootUser.GetError(txt_user_root) <> "" Or _
+            ep_rootPass.GetError(txt_pass_root) <> "" Or ep_adminUser.GetError(txt_user_admin) <> "" Or _
+            ep_adminPass.GetError(txt_pass_admin) <> "" Or ep_site1.GetError(txt_site1) <> "" Or _
+            ep_site2.GetError(txt_site2) <> "" Or ep_site3.GetError(txt_site3) <> "" Or _
+            ep_interval.GetError(nud_interval) <> ""
+    End Function
 
     Private Sub txt_ip_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txt_ip.Validating
         If Trim(txt_ip.Text) = "" Then
@@ -497,7 +507,7 @@ Public Class frmMain
 
     Private Sub DisplayNotificationWindow(ByVal strMessage As String)
         Dim fromImage As Image
-        ' The image is reloaded from disk on every popup.
+        ' The image is reloaded from disk on every popup, and released once its thumbnail is made.
         fromImage = Bitmap.FromFile("./Images/icon.gif")
         With NotificationWindow
             .CloseButton = True
@@ -511,10 +521,12 @@ Public Class frmMain
             .ShowStyle = VbPowerPack.NotificationShowStyle.SlideAndFade
             .Notify(strMessage)
         End With
+        fromImage.Dispose()
     End Sub
 
     Private Sub btn_appliquer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_appliquer.Click
-        If Valid Then
+        Me.ValidateChildren()
+        If Valid And Not ErrorShown() Then
             saveSettings()
         Else
             MsgBox("Il y a des erreurs. Merci de vérifier les données saisies.", MsgBoxStyle.Exclamation)

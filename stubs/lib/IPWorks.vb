@@ -52,10 +52,10 @@ Namespace nsoftware.IPWorks
             End Set
         End Property
 
-        ''' <summary>Sends its text as one line on the open connection.</summary>
+        ''' <summary>Sends its text as it is on the open connection; the caller ends its lines.</summary>
         Public WriteOnly Property DataToSend As String
             Set(ByVal value As String)
-                Dim bytes As Byte() = System.Text.Encoding.ASCII.GetBytes(value & vbCrLf)
+                Dim bytes As Byte() = System.Text.Encoding.ASCII.GetBytes(value)
                 client.GetStream().Write(bytes, 0, bytes.Length)
             End Set
         End Property
