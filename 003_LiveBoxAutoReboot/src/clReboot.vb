@@ -42,11 +42,11 @@ Public Class clReboot
                 ' User, password and reboot go out one second apart, each as a line ended by CR LF,
                 ' so a session holds its worker thread about four seconds.
                 Threading.Thread.Sleep(1000)
-                telnet.DataToSend = New String(CType(user, Char()), 0, Len(user)) & vbCrLf
+                telnet.DataToSend = user & vbCrLf
                 Threading.Thread.Sleep(1000)
-                telnet.DataToSend = New String(CType(password, Char()), 0, Len(password)) & vbCrLf
+                telnet.DataToSend = password & vbCrLf
                 Threading.Thread.Sleep(1000)
-                telnet.DataToSend = New String(CType("reboot", Char()), 0, 6) & vbCrLf
+                telnet.DataToSend = "reboot" & vbCrLf
                 Threading.Thread.Sleep(1000)
                 telnet.Connected = False
                 TelnetSuccess = True
