@@ -202,7 +202,7 @@ Public Class frmMain
         HideWindow()
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctx_trayicon_ouvrir.Click
+    Private Sub ctx_trayicon_ouvrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctx_trayicon_ouvrir.Click
 
         RestoreWindow()
     End Sub
