@@ -91,7 +91,7 @@ Public Class FrmMainTests
     Public Sub ConfigurerReachesAnAnsweringLiveBox()
         Using form As New frmMain
             form.txt_ip.Text = "127.0.0.1"
-            Assert.True(CallPrivate(form, "checkLibeBoxConnexion"))
+            Assert.True(CallPrivate(form, "checkLiveBoxConnexion"))
         End Using
     End Sub
 

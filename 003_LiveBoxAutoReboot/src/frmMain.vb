@@ -140,7 +140,7 @@ Public Class frmMain
     End Sub
 
 
-    Private Function checkLibeBoxConnexion() As Boolean
+    Private Function checkLiveBoxConnexion() As Boolean
         Try
             Dim ipping As New nsoftware.IPWorks.Ping
             ' This timeout is fixed, independent of the configurable ping timeout passed to
@@ -439,9 +439,9 @@ Public Class frmMain
     End Sub
 
     Private Sub configurer()
-        ' The wait cursor covers the blocking ping in checkLibeBoxConnexion.
+        ' The wait cursor covers the blocking ping in checkLiveBoxConnexion.
         Cursor = Cursors.WaitCursor
-        If checkLibeBoxConnexion() Then
+        If checkLiveBoxConnexion() Then
             ' The router's web page opens in the default browser only after the ping succeeded.
             Process.Start("http://" & txt_ip.Text)
         End If
