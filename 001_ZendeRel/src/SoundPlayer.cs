@@ -7,12 +7,12 @@ namespace ZendeRel
     /// </summary>
     public class SoundPlayer
     {
-        private Microsoft.DirectX.AudioVideoPlayback.Audio monAudio;
+        private Audio monAudio;
 
         /// <summary>
         /// The file is loaded here, so a bad path fails at construction, not at play.
         /// </summary>
-        public SoundPlayer(string file) => monAudio = new Microsoft.DirectX.AudioVideoPlayback.Audio(file);
+        public SoundPlayer(string file) => monAudio = new Audio(file);
 
         public void PlaySound() { 
             monAudio.Play(); 
